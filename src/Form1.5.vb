@@ -173,6 +173,15 @@ Partial Public Class Form1
         End If
         Return Val
     End Function
+    ''' <summary>
+    ''' Field n of text split at delimiter, counted from 1: ("2011,5,9", ",", 2) gives "5". A field
+    ''' past the end gives "".
+    ''' </summary>
+    Private Function NthField(ByVal text As String, ByVal delimiter As String, ByVal n As Integer) As String
+        Dim fields() As String = Split(text, delimiter)
+        If n < 1 Or n > fields.Length Then Return ""
+        Return fields(n - 1)
+    End Function
     Private Sub dButtonArray_Click(ByVal sender As Object, ByVal e As EventArgs)
         ' Auto-scroll is stopped first so the list does not move while the dialog is open; it is
         ' turned back on only if deletion is declined.
