@@ -134,7 +134,7 @@ Partial Public Class Form1
     End Sub 'mDisplay
     ''' <summary>
     ''' Hour 15, minute 5, second 9 gives "03:05:09 PM", with two spaces after the date part; month
-    ''' and day are not padded. Hour 12 becomes "00 PM".
+    ''' and day are not padded. Hour 12 becomes "12 PM" and hour 0 "12 AM".
     ''' </summary>
     Private Function MakeDate(ByVal y As String, ByVal m As String, ByVal d As String, ByVal h As String, ByVal n As String, ByVal s As String) As String
         Dim Slash As String = "/"
@@ -147,6 +147,7 @@ Partial Public Class Form1
         Else
             Half = "AM"
         End If
+        If CInt(h) = 0 Then h = "12"
         If CInt(h) < 10 Then
             h = "0" & h
         End If

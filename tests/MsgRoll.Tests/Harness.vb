@@ -33,12 +33,12 @@ Module Harness
     ''' Disposes the default forms and points the application-data folder at a new empty one.
     ''' </summary>
     Function NewHome() As String
-        Forms.Form1 = Nothing
-        Forms.Form2 = Nothing
-        Forms.Form3 = Nothing
-        Forms.Form5 = Nothing
-        Forms.Preferences1 = Nothing
         Forms.Startup1 = Nothing
+        Forms.Preferences1 = Nothing
+        Forms.Form5 = Nothing
+        Forms.Form3 = Nothing
+        Forms.Form2 = Nothing
+        Forms.Form1 = Nothing
         Dim home As String = Path.Combine(Path.GetTempPath(), "msgroll-" & Path.GetRandomFileName())
         Directory.CreateDirectory(home)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", home)
@@ -133,6 +133,47 @@ Module Harness
     ''' </summary>
     Function RunChild(scenario As String) As Integer
         Return RunExe(Assembly.GetExecutingAssembly().Location, scenario.Replace(".", " "))
+    End Function
+
+    ''' <summary>
+    ''' Writes MsgData1.xml as the program saves it; a row is title, message text, date
+    ''' ("year,month,day,hour,minute,second"), picture (code or path) and stars.
+    ''' </summary>
+    Sub WriteMessages(home As String, ParamArray rows As String()())
+        Directory.CreateDirectory(AppDir(home))
+        Dim doc = <MsgData><%= From r In rows Select
+                                <Messages><mTitle><%= r(0) %></mTitle><mMessage><%= "{\rtf1\ansi " & r(1) & "\par}" %></mMessage>
+                                    <mTSecs>1</mTSecs><mDate><%= r(2) %></mDate><pPath><%= r(3) %></pPath><pTSecs><%= r(3) %></pTSecs>
+                                    <mStars><%= r(4) %></mStars><X1>0</X1><X2>0</X2><X3>0</X3></Messages> %></MsgData>
+        doc.Save(Path.Combine(AppDir(home), "MsgData1.xml"))
+    End Sub
+
+    ''' <summary>
+    ''' The values of one element in every record of a saved XML file, in order.
+    ''' </summary>
+    Function Saved(file As String, element As String) As List(Of String)
+        Return ReadXml(file).SelectNodes("//" & element).Cast(Of XmlNode)().Select(Function(n) n.InnerText).ToList()
+    End Function
+
+    ''' <summary>
+    ''' Sets one node of settings.xml (made by Start) and reads the settings again.
+    ''' </summary>
+    Sub SetSetting(node As String, value As String)
+        Dim doc As XmlDocument = ReadXml(Forms.Form1.settingsxml0)
+        doc.SelectSingleNode("Data/" & node).InnerText = value
+        doc.Save(Forms.Form1.settingsxml0)
+        ReadSettings()
+    End Sub
+
+    ''' <summary>
+    ''' True once the program has relaunched itself (waits up to 30 seconds for its mark).
+    ''' </summary>
+    Function Relaunched(home As String) As Boolean
+        For i As Integer = 1 To 300
+            If File.Exists(Path.Combine(home, "relaunched")) Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return False
     End Function
 
     Function ReadXml(file As String) As XmlDocument
