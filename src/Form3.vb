@@ -312,7 +312,7 @@ Public Class Form3
         ' Year, month, day and Environment.TickCount are joined as plain digits, with no padding
         ' or separators. The same string feeds both the file name and the list entry.
         myPicFName = ts1.Year & ts1.Month & ts1.Day & Environment.TickCount
-        myPicPath = picFolder1 & "\" & myPicFName & myPicExt
+        myPicPath = IO.Path.Combine(picFolder1, myPicFName & myPicExt)
         Try
             Dim Ptmp As Image = Nothing
             ' If no image has been loaded, img1 is Nothing and RectFrame throws. The Catch below

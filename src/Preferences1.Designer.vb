@@ -336,7 +336,6 @@ Partial Class Preferences1
         Me.EditButton2.TabIndex = 3
         Me.EditButton2.Text = "Edit"
         Me.EditButton2.UseVisualStyleBackColor = True
-        Me.EditButton2.Visible = False
         '
         'AddButton2
         '

@@ -658,11 +658,12 @@ Public Class Preferences1
                 MsgBox("Please drag and drop an image file")
                 Exit Sub
             Else
-                ' The comparison is case-sensitive, so ".JPG" or ".Png" falls to the Exit Sub
-                ' below. That ends the whole drop, and Form1.pSave is not reached for files
-                ' already added by it.
-                If fi.Extension = ".bmp" Or fi.Extension = ".jpg" Or fi.Extension = ".jpeg" Or fi.Extension = ".png" _
-                    Or fi.Extension = ".tif" Or fi.Extension = ".tiff" Then
+                ' The comparison ignores case, so ".JPG" or ".Png" is taken too. Any other
+                ' extension falls to the Exit Sub below. That ends the whole drop, and
+                ' Form1.pSave is not reached for files already added by it.
+                Dim fExt As String = LCase(fi.Extension)
+                If fExt = ".bmp" Or fExt = ".jpg" Or fExt = ".jpeg" Or fExt = ".png" _
+                    Or fExt = ".tif" Or fExt = ".tiff" Then
 
                     FilePart = ".jpg"
                     Dim mFP0 As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & Form1.CompanyFolder &
@@ -675,7 +676,7 @@ Public Class Preferences1
                     Dim mFP2 As String = i & dt.Year & dt.Month & dt.Day _
                         & Environment.TickCount
 
-                    FileDest = mFP1 & "\" & mFP2 & FilePart
+                    FileDest = IO.Path.Combine(mFP1, mFP2 & FilePart)
 
                     Try
                         'Create picture from Source and save to Destination
@@ -723,6 +724,7 @@ Public Class Preferences1
         Next
 
         Form1.pSave()
+        xLoad() 'Reload listview to show dropped pictures
 
     End Sub
 
@@ -867,7 +869,22 @@ Public Class Preferences1
     End Sub
 
     Private Sub EditButton2_Click(sender As Object, e As EventArgs) Handles EditButton2.Click
-
+        ' Form4 edits the selected picture's title; the index is the same in Form1.ListViewP1.
+        Dim xIndex As Integer = ListViewP8.SelectedItems.Item(0).Index
+        TopMost = False
+        Me.Enabled = False
+        Form4.Show()
+        Form4.IndexBox1.Text = xIndex
+        Form4.NameBoxR1.Text = ListViewP8.Items(xIndex).SubItems(0).Text
+        Form4.PictureBox2.Image = PictureBox2.Image
+        ' Placed as AddButton2 places Form3: at this form's top and centred, or where it last was.
+        If Form1.Form4LBox1.Text = "" Or Form1.Form4TBox1.Text = "" Then
+            Form4.Top = Me.Top
+            Form4.Left = Me.Left + ((Me.Width - Form4.Width) / 2)
+        Else
+            Form4.Left = CInt(Form1.Form4LBox1.Text)
+            Form4.Top = CInt(Form1.Form4TBox1.Text)
+        End If
     End Sub
 
 End Class

@@ -23,6 +23,8 @@ Module Harness
         GetType(Harness).Assembly.GetType("MsgRoll.Tests." & args(0)).GetMethod(args(1)).Invoke(Nothing, Nothing)
     End Sub
 
+    ReadOnly Waiting As New List(Of Timer)
+
     ReadOnly Property Forms As MsgRoll.My.MyProject.MyForms
         Get
             Return MsgRoll.My.MyProject.Forms
@@ -33,10 +35,13 @@ Module Harness
     ''' Disposes the default forms and points the application-data folder at a new empty one.
     ''' </summary>
     Function NewHome() As String
+        Waiting.ForEach(Sub(t) t.Dispose())
+        Waiting.Clear()
         Forms.Startup1 = Nothing
+        Forms.Form4 = Nothing
+        Forms.Form3 = Nothing
         Forms.Preferences1 = Nothing
         Forms.Form5 = Nothing
-        Forms.Form3 = Nothing
         Forms.Form2 = Nothing
         Forms.Form1 = Nothing
         Dim home As String = Path.Combine(Path.GetTempPath(), "msgroll-" & Path.GetRandomFileName())
@@ -85,14 +90,13 @@ Module Harness
     End Sub
 
     ''' <summary>
-    ''' Acts on the next visible form of the given type (a modal dialog) once it shows; gives up
-    ''' after ten seconds.
+    ''' Acts on the next visible form of the given type (a modal dialog) once it shows; the next
+    ''' test's NewHome stops the wait if none showed.
     ''' </summary>
     Sub WhenShown(typeName As String, act As Action(Of Form))
         Dim t As New Timer With {.Interval = 100}
-        Dim since As DateTime = DateTime.Now
+        Waiting.Add(t)
         AddHandler t.Tick, Sub()
-                               If DateTime.Now - since > TimeSpan.FromSeconds(10) Then t.Dispose() : Return
                                For Each f As Form In Application.OpenForms
                                    If f.GetType().Name = typeName AndAlso f.Visible Then
                                        t.Dispose()
@@ -154,6 +158,40 @@ Module Harness
     Function Saved(file As String, element As String) As List(Of String)
         Return ReadXml(file).SelectNodes("//" & element).Cast(Of XmlNode)().Select(Function(n) n.InnerText).ToList()
     End Function
+
+    ''' <summary>
+    ''' Makes one 96x96 JPEG a title in the Pictures folder and writes PictData1.xml as the program
+    ''' saves it; returns the pictures' paths.
+    ''' </summary>
+    Function WritePictures(home As String, ParamArray titles As String()) As List(Of String)
+        Dim folder As String = Path.Combine(AppDir(home), "Pictures")
+        Directory.CreateDirectory(folder)
+        Dim files As List(Of String) = titles.Select(Function(t) Path.Combine(folder, t & ".jpg")).ToList()
+        For Each file As String In files
+            Using picture As New Bitmap(96, 96)
+                picture.Save(file, Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        Dim doc = <PictData><%= From i In Enumerable.Range(0, titles.Length) Select
+                                 <MsgPictures><pTitle><%= titles(i) %></pTitle><pFile><%= files(i) %></pFile><pSecs><%= "3" & i %></pSecs>
+                                     <X1>0</X1><X2>0</X2><X3>0</X3></MsgPictures> %></PictData>
+        doc.Save(Path.Combine(AppDir(home), "PictData1.xml"))
+        Return files
+    End Function
+
+    ''' <summary>
+    ''' A private field of a form or dialog, for working a Mono dialog as a user would.
+    ''' </summary>
+    Function Field(Of T)(owner As Object, name As String, Optional declaredIn As Type = Nothing) As T
+        Return CType(If(declaredIn, owner.GetType()).GetField(name, Flags).GetValue(owner), T)
+    End Function
+
+    ''' <summary>
+    ''' Acts on the next common dialog (file or folder) once it shows.
+    ''' </summary>
+    Sub WhenDialog(act As Action(Of CommonDialog))
+        WhenShown("DialogForm", Sub(f) act(Field(Of CommonDialog)(f, "owner")))
+    End Sub
 
     ''' <summary>
     ''' Sets one node of settings.xml (made by Start) and reads the settings again.

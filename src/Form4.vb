@@ -1,0 +1,51 @@
+Public Class Form4
+
+    Private Sub Form4_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Text = "Editing message pictures..."
+        TopMost = True
+        ' "1" marks this dialog as open. FormClosed sets it back to "0".
+        Form1.Form4Box1.Text = "1"
+    End Sub
+
+    Private Sub Form4_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Preferences1.TopMost = True
+        Preferences1.Enabled = True
+        Form1.Form4Box1.Text = "0"
+        ' The window bounds are stored in Form1 text boxes as text, as Form3 does.
+        Form1.Form4LBox1.Text = Left
+        Form1.Form4TBox1.Text = Top
+        Form1.Form4WBox1.Text = Width
+        Form1.Form4HBox1.Text = Height
+    End Sub
+
+    Private Sub CancelButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton1.Click
+        Close()
+    End Sub
+
+    Private Sub OkayButton1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
+        ' Form3's rule for a title: at least three characters and no double quote, ampersand or
+        ' apostrophe.
+        Dim tmpS1 As String = NameBoxR1.Text
+        Dim t0l As Integer
+        Dim onl As Integer
+        If Len(tmpS1) >= 3 Then t0l = 1 Else t0l = 0
+        If tmpS1.Contains("""") Or tmpS1.Contains("&") Or tmpS1.Contains("'") Then
+            onl = 0 : Label3.Visible = True
+        Else
+            onl = 1 : Label3.Visible = False
+        End If
+        If t0l = 1 And onl = 1 Then OkayButton1.Enabled = True Else OkayButton1.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' IndexBox1 holds the picture's row in Form1.ListViewP1, which Preferences1's list mirrors.
+    ''' </summary>
+    Private Sub OkayButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayButton1.Click
+        Form1.ListViewP1.Items(CInt(IndexBox1.Text)).Text = NameBoxR1.Text
+        Form1.pSave()
+        Form1.pLoad()
+        Preferences1.xLoad() 'Reload listview to show the new title
+        Close()
+    End Sub
+
+End Class
