@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Xml
-
 Module B01_Create
 
     ''' <summary>

@@ -1,5 +1,3 @@
-Imports System.Xml
-
 Module B02_Read
 
     ' Window left, top, width and height as read from settings.xml.

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports MsgRoll.B02_Read
-
 ''' <summary>
 ''' What the tests share. Every test begins behind Form1_Load's expiry check: it takes the default
 ''' Form1 without showing it and runs Form1_Load's steps from label 30 (Start). A job that ends in
