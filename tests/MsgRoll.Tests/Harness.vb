@@ -201,14 +201,21 @@ Module Harness
     End Sub
 
     ''' <summary>
-    ''' True once the program has relaunched itself (waits up to 30 seconds for its mark).
+    ''' True once a file that another process writes exists (waits up to 30 seconds).
     ''' </summary>
-    Function Relaunched(home As String) As Boolean
+    Function Appears(file As String) As Boolean
         For i As Integer = 1 To 300
-            If File.Exists(Path.Combine(home, "relaunched")) Then Return True
+            If IO.File.Exists(file) Then Return True
             Threading.Thread.Sleep(100)
         Next
         Return False
+    End Function
+
+    ''' <summary>
+    ''' True once the program has relaunched itself (the relaunch leaves its mark).
+    ''' </summary>
+    Function Relaunched(home As String) As Boolean
+        Return Appears(Path.Combine(home, "relaunched"))
     End Function
 
     Function ReadXml(file As String) As XmlDocument

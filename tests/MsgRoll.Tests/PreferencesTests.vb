@@ -250,10 +250,7 @@ Public Class PreferencesTests
         Try
             Start()
             OpenPreferences(2).ShowButton1.PerformClick()
-            For i As Integer = 1 To 100
-                If File.Exists(said) Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
+            Assert.True(Appears(said))
             Assert.Equal(AppDir(home), File.ReadAllText(said).Trim())
         Finally
             Environment.SetEnvironmentVariable("PATH", oldPath)
