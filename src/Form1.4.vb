@@ -100,6 +100,7 @@ Partial Public Class Form1
         Dim gr As Graphics = Graphics.FromImage(output)
         gr.InterpolationMode = Quality
         gr.DrawImage(Source, destRect)
+        gr.Dispose()
         Return output
     End Function
 
@@ -117,12 +118,12 @@ Partial Public Class Form1
         Dim nList As XmlNodeList = xmlerror.SelectNodes("PictData/MsgPictures") 'load data
         Dim node As XmlNode
         For Each node In nList
-            Dim Ipt1 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("pTitle").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Ipt2 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("pFile").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Ipt3 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("pSecs").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Ipt4 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("X1").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Ipt5 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("X2").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Ipt6 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("X3").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
+            Dim Ipt1 As String = node.SelectSingleNode("pTitle").InnerText
+            Dim Ipt2 As String = node.SelectSingleNode("pFile").InnerText
+            Dim Ipt3 As String = node.SelectSingleNode("pSecs").InnerText
+            Dim Ipt4 As String = node.SelectSingleNode("X1").InnerText
+            Dim Ipt5 As String = node.SelectSingleNode("X2").InnerText
+            Dim Ipt6 As String = node.SelectSingleNode("X3").InnerText
             ' Column order must match the SubItems indexes written by pSave.
             ListViewP1.Items.Add(New ListViewItem(New String() {Ipt1, Ipt2, Ipt3, Ipt4, Ipt5, Ipt6})) 'listview add
         Next
@@ -211,16 +212,16 @@ Partial Public Class Form1
         Dim nList As XmlNodeList = xmlerror.SelectNodes("MsgData/Messages") 'load data
         Dim node As XmlNode
         For Each node In nList
-            Dim Imt1 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("mTitle").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt2 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("mMessage").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt3 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("mTSecs").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt4 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("mDate").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt5 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("pPath").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt6 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("pTSecs").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt7 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("mStars").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt8 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("X1").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt9 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("X2").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
-            Dim Imt10 As String = Replace(Replace(Replace(Replace(Replace(node.SelectSingleNode("X3").InnerText, "&amp;", "&"), "&lt;", "<"), "&gt;", ">"), "&quot;", """"), "&apos;", "'")
+            Dim Imt1 As String = node.SelectSingleNode("mTitle").InnerText
+            Dim Imt2 As String = node.SelectSingleNode("mMessage").InnerText
+            Dim Imt3 As String = node.SelectSingleNode("mTSecs").InnerText
+            Dim Imt4 As String = node.SelectSingleNode("mDate").InnerText
+            Dim Imt5 As String = node.SelectSingleNode("pPath").InnerText
+            Dim Imt6 As String = node.SelectSingleNode("pTSecs").InnerText
+            Dim Imt7 As String = node.SelectSingleNode("mStars").InnerText
+            Dim Imt8 As String = node.SelectSingleNode("X1").InnerText
+            Dim Imt9 As String = node.SelectSingleNode("X2").InnerText
+            Dim Imt10 As String = node.SelectSingleNode("X3").InnerText
             ' Column order must match the SubItems indexes written by mSave.
             ListViewM1.Items.Add(New ListViewItem(New String() {Imt1, Imt2, Imt3, Imt4, Imt5, Imt6, Imt7, Imt8, Imt9, Imt10})) 'listview add
         Next

@@ -154,6 +154,7 @@ Public Class Form2
                 Dim pathBmp As New System.Drawing.Bitmap(Form1.ListViewP1.Items(num).SubItems(1).Text)
                 dpBmp = New System.Drawing.Bitmap(pathBmp)
                 pathBmp.Dispose()
+                If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
                 PictureBox2.Image = CType(dpBmp, Image)
                 pPathBox1.Text = Form1.ListViewP1.Items(num).SubItems(1).Text
                 pTSecsBox1.Text = Form1.ListViewP1.Items(num).SubItems(2).Text

@@ -27,6 +27,8 @@ Public Class Form3
         g.InterpolationMode = Quality
         ' paint Source onto Result
         g.DrawImage(Source, rctSource)
+        g.Dispose()
+        Result2.Dispose()
         Return Result
     End Function
 
@@ -66,6 +68,7 @@ Public Class Form3
         g.InterpolationMode = Quality
         ' resize Source to Result
         g.DrawImage(Source, rct)
+        g.Dispose()
         Return Result
     End Function
     '-----------------------------------------------------------------------------------
@@ -247,25 +250,27 @@ Public Class Form3
         myDirInit1 = B02_Read.set002
         ' Falls back to the Desktop when the stored folder no longer exists.
         If Not IO.Directory.Exists(myDirInit1) Then dlg1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) Else dlg1.InitialDirectory = myDirInit1
-        ' Any other exception is swallowed with no message. PathBoxR1 is filled before loading, so
-        ' it keeps the chosen path even if loading fails.
+        ' PathBoxR1 is filled only once the picture has loaded, so a file that fails to load leaves
+        ' it as it was and the Add button does not take that file.
         If (dlg1.ShowDialog = DialogResult.OK) Then
             Try
                 myFName1 = dlg1.FileName
 
-                PathBoxR1.Text = myFName1
-
                 Dim tmpImg As Image = Image.FromFile(myFName1) 'Lock this file
                 ' The pixels are copied into a new Bitmap held in img1, which OkayButton1_Click
-                ' rescales again when saving.
+                ' rescales again when saving; disposing tmpImg releases the file.
                 img1 = New Bitmap(tmpImg)
+                tmpImg.Dispose()
                 ' Add image to picturebox
                 PictureBox2.Image = Rescale(RectFrame(img1, 0), 96, 96)
+
+                PathBoxR1.Text = myFName1
             Catch ex As IO.FileNotFoundException
                 MsgBox(Form1.AppTitle & " cannot locate the selected file.")
             Catch ex As IO.FileLoadException
                 MsgBox(Form1.AppTitle & " cannot load the selected file.")
             Catch ex As Exception
+                MsgBox(Form1.AppTitle & " cannot load the selected file.")
             End Try
         End If
     End Sub
@@ -317,11 +322,14 @@ Public Class Form3
             Dim Ptmp As Image = Nothing
             ' If no image has been loaded, img1 is Nothing and RectFrame throws. The Catch below
             ' turns that into the error message.
-            Ptmp = Rescale(RectFrame(img1, 0), 96, 96)
+            Dim Pframe As Image = RectFrame(img1, 0)
+            Ptmp = Rescale(Pframe, 96, 96)
+            Pframe.Dispose()
 
             ' Save throws if the Pictures folder does not exist. That is caught, and no list item
             ' is added.
             Ptmp.Save(myPicPath, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Ptmp.Dispose()
 
             'convert date and time to seconds...
             Dim dT1 As New DateTime(1980, 1, 1)

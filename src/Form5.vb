@@ -244,6 +244,7 @@ Public Class Form5
                 Pic2 = New Bitmap(CType(Pic, Image))
 
                 Pic.Dispose()
+                If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
                 PictureBox2.Image = CType(Pic2, Image)
 
                 pPathBox1.Text = Form1.ListViewP1.Items(selectedindex).SubItems(1).Text

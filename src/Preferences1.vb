@@ -565,6 +565,8 @@ Public Class Preferences1
 
         ' Draw the source picture on the final bitmap.
         GfxFinal.DrawImage(Source, ImageBounds)
+        GfxFinal.Dispose()
+        MakeRectImage.Dispose()
 
         Return FinalBmp
     End Function
@@ -613,6 +615,7 @@ Public Class Preferences1
 
         ' Draw the image.
         GetNewBmp.DrawImage(Source, ResizeMe)
+        GetNewBmp.Dispose()
 
         Return NewBmp
 
@@ -652,15 +655,15 @@ Public Class Preferences1
 
         For i = 0 To table.Length - 1
             Dim fi = New System.IO.FileInfo(table(i))
-            ' A folder anywhere in the drop stops processing at that entry. Files before it stay
-            ' added to Form1.ListViewP1 without a save.
+            ' A folder anywhere in the drop stops processing at that entry. Files before it are
+            ' saved and listed.
             If (fi.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
                 MsgBox("Please drag and drop an image file")
-                Exit Sub
+                Exit For
             Else
                 ' The comparison ignores case, so ".JPG" or ".Png" is taken too. Any other
-                ' extension falls to the Exit Sub below. That ends the whole drop, and
-                ' Form1.pSave is not reached for files already added by it.
+                ' extension falls to the Exit For below. That ends the drop there, and the
+                ' files already added by it are saved.
                 Dim fExt As String = LCase(fi.Extension)
                 If fExt = ".bmp" Or fExt = ".jpg" Or fExt = ".jpeg" Or fExt = ".png" _
                     Or fExt = ".tif" Or fExt = ".tiff" Then
@@ -684,12 +687,14 @@ Public Class Preferences1
                         ' A border of 0 gives a same-size copy on a white background, so any
                         ' transparency becomes white before the JPEG save. The result is then
                         ' fitted into 96 x 96.
-                        newImage = Rescale(RectFrame(Image.FromFile(fi.FullName), 0, Drawing2D.InterpolationMode.HighQualityBicubic),
-                        96, 96, Drawing2D.InterpolationMode.HighQualityBicubic)
+                        Using SourceImage As Image = Image.FromFile(fi.FullName), FramedImage As Image = RectFrame(SourceImage, 0, Drawing2D.InterpolationMode.HighQualityBicubic)
+                            newImage = Rescale(FramedImage, 96, 96, Drawing2D.InterpolationMode.HighQualityBicubic)
+                        End Using
                         ' Every source format is stored as JPEG under a ".jpg" name. If the
-                        ' Pictures folder is missing, the save throws and the empty catch skips
-                        ' that file silently.
+                        ' Pictures folder is missing, the save throws and the catch tells the user
+                        ' that file is skipped.
                         newImage.Save(FileDest, Imaging.ImageFormat.Jpeg)
+                        newImage.Dispose()
 
                         'Create ListViewItem
                         Dim d0 As New Date(1980, 1, 1, 0, 0, 0)
@@ -715,10 +720,10 @@ Public Class Preferences1
                         X = X + 1
 
                     Catch ex As Exception
-
+                        MsgBox(Form1.AppTitle & " cannot load " & fi.Name & ".")
                     End Try
                 Else
-                    Exit Sub
+                    Exit For
                 End If
             End If
         Next
@@ -784,6 +789,7 @@ Public Class Preferences1
                 ' DeleteButton2_Click.
                 image0 = New Bitmap(image)
                 image.Dispose()
+                If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
                 PictureBox2.Image = image0
 
             Catch myex As FileNotFoundException

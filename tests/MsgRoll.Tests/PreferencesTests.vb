@@ -123,11 +123,20 @@ Public Class PreferencesTests
         prefs.AddButton2.PerformClick()
         Dim add As MsgRoll.Form3 = Forms.Form3
         Assert.False(prefs.Enabled)
-        WhenDialog(Sub(d)
-                       Field(Of ComboBox)(d, "fileNameComboBox", GetType(FileDialog)).Text = source
-                       Field(Of Button)(d, "openSaveButton", GetType(FileDialog)).PerformClick()
-                   End Sub)
-        Click(add.OpenToolStripMenuItem)
+        Dim pick = Sub(file As String)
+                       WhenDialog(Sub(d)
+                                      Field(Of ComboBox)(d, "fileNameComboBox", GetType(FileDialog)).Text = file
+                                      Field(Of Button)(d, "openSaveButton", GetType(FileDialog)).PerformClick()
+                                  End Sub)
+                       Click(add.OpenToolStripMenuItem)
+                   End Sub
+        Dim broken As String = Path.Combine(home, "broken.png")
+        File.WriteAllText(broken, "not a picture")
+        Dim said As List(Of String) = Answer(DialogResult.OK)
+        pick(broken)
+        Assert.Equal({"MsgRoll cannot load the selected file."}, said)
+        Assert.Equal("", add.PathBoxR1.Text)
+        pick(source)
         Assert.Equal(source, add.PathBoxR1.Text)
         Assert.NotNull(add.PictureBox2.Image)
 
@@ -150,7 +159,7 @@ Public Class PreferencesTests
     End Sub
 
     <Fact>
-    Sub DroppedImagesBecomeSmallJpegsTitledHelloAndAFolderIsRefused()
+    Sub DroppedImagesBecomeSmallJpegsTitledHelloAndAFolderOrOtherFileEndsTheDrop()
         Dim home As String = NewHome()
         Dim camera As String = Path.Combine(home, "IMG_0001.JPG")
         Dim drawing As String = Path.Combine(home, "drawing.png")
@@ -158,9 +167,11 @@ Public Class PreferencesTests
             picture.Save(camera, Imaging.ImageFormat.Jpeg)
             picture.Save(drawing, Imaging.ImageFormat.Png)
         End Using
+        Dim notes As String = Path.Combine(home, "notes.txt")
+        File.WriteAllText(notes, "")
         Start()
         Dim prefs As MsgRoll.Preferences1 = OpenPreferences(1)
-        Drop(prefs, camera, drawing)
+        Drop(prefs, camera, drawing, notes)
         Assert.Equal({"Hello", "Hello"}, Saved(PictData(home), "pTitle"))
         For Each file As String In Saved(PictData(home), "pFile")
             Assert.Equal(Path.Combine(AppDir(home), "Pictures"), Path.GetDirectoryName(file))
