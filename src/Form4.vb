@@ -43,7 +43,6 @@ Public Class Form4
     Private Sub OkayButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayButton1.Click
         Form1.ListViewP1.Items(CInt(IndexBox1.Text)).Text = NameBoxR1.Text
         Form1.pSave()
-        Form1.pLoad()
         Preferences1.xLoad() 'Reload listview to show the new title
         Close()
     End Sub
