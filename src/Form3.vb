@@ -286,7 +286,7 @@ Public Class Form3
     End Sub
 #End Region
 #Region "Okaying"
-    Private Sub OkayButton1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
+    Private Sub OkayTimer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
         'Check, if values in input field are valid and enable OkayButton1 if required
         Dim tmpS1 As String = NameBoxR1.Text
         Dim t0l As Integer

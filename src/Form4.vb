@@ -22,7 +22,7 @@ Public Class Form4
         Close()
     End Sub
 
-    Private Sub OkayButton1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
+    Private Sub OkayTimer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
         ' Form3's rule for a title: at least three characters and no double quote, ampersand or
         ' apostrophe.
         Dim tmpS1 As String = NameBoxR1.Text

@@ -68,7 +68,7 @@ Partial Class Preferences1
         Me.RadioButtonB2 = New System.Windows.Forms.RadioButton()
         Me.RadioButtonB1 = New System.Windows.Forms.RadioButton()
         Me.GroupBoxB2 = New System.Windows.Forms.GroupBox()
-        Me.DeskopButton2 = New System.Windows.Forms.Button()
+        Me.DesktopButton2 = New System.Windows.Forms.Button()
         Me.SelectButtonB1 = New System.Windows.Forms.Button()
         Me.PathBoxB1 = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -546,7 +546,7 @@ Partial Class Preferences1
         '
         'GroupBoxB2
         '
-        Me.GroupBoxB2.Controls.Add(Me.DeskopButton2)
+        Me.GroupBoxB2.Controls.Add(Me.DesktopButton2)
         Me.GroupBoxB2.Controls.Add(Me.SelectButtonB1)
         Me.GroupBoxB2.Controls.Add(Me.PathBoxB1)
         Me.GroupBoxB2.Controls.Add(Me.Label4)
@@ -557,14 +557,14 @@ Partial Class Preferences1
         Me.GroupBoxB2.TabStop = False
         Me.GroupBoxB2.Text = "Export file and folder"
         '
-        'DeskopButton2
+        'DesktopButton2
         '
-        Me.DeskopButton2.Location = New System.Drawing.Point(90, 50)
-        Me.DeskopButton2.Name = "DeskopButton2"
-        Me.DeskopButton2.Size = New System.Drawing.Size(60, 23)
-        Me.DeskopButton2.TabIndex = 17
-        Me.DeskopButton2.Text = "Desktop"
-        Me.DeskopButton2.UseVisualStyleBackColor = True
+        Me.DesktopButton2.Location = New System.Drawing.Point(90, 50)
+        Me.DesktopButton2.Name = "DesktopButton2"
+        Me.DesktopButton2.Size = New System.Drawing.Size(60, 23)
+        Me.DesktopButton2.TabIndex = 17
+        Me.DesktopButton2.Text = "Desktop"
+        Me.DesktopButton2.UseVisualStyleBackColor = True
         '
         'SelectButtonB1
         '
@@ -842,7 +842,7 @@ Partial Class Preferences1
     Friend WithEvents CheckBox05 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox04 As System.Windows.Forms.CheckBox
     Friend WithEvents DesktopButton1 As System.Windows.Forms.Button
-    Friend WithEvents DeskopButton2 As System.Windows.Forms.Button
+    Friend WithEvents DesktopButton2 As System.Windows.Forms.Button
     Friend WithEvents RestartButton1 As System.Windows.Forms.Button
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox

@@ -534,7 +534,7 @@ Public Class Preferences1
         End With
     End Sub
 
-    Private Sub DeskopButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeskopButton2.Click
+    Private Sub DesktopButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DesktopButton2.Click
         PathBoxB1.Text = System.Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
     End Sub
 
@@ -634,18 +634,18 @@ Public Class Preferences1
 
     End Sub
 
-    Private Sub PictureBoxC2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBoxB1.DragEnter
+    Private Sub PictureBoxB1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBoxB1.DragEnter
         ' Only FileDrop data is accepted. Anything else leaves Effect at None, so DragDrop never
         ' fires for it.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
 
     End Sub
 
-    Private Sub PictureBoxC2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxB1.MouseDown
+    Private Sub PictureBoxB1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxB1.MouseDown
         DoDragDrop(Me, DragDropEffects.Copy)
     End Sub
 
-    Private Sub PictureBoxC2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBoxB1.DragDrop
+    Private Sub PictureBoxB1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBoxB1.DragDrop
         Dim table As Array = CType(e.Data.GetData(DataFormats.FileDrop), Array)
 
         Dim FilePart As String

@@ -104,7 +104,7 @@ Public Class PreferencesTests
         WhenDialog(Sub(d) Field(Of Button)(d, "cancelButton").PerformClick())
         prefs.SelectButtonB1.PerformClick()
         Assert.Equal(home, prefs.PathBoxB1.Text)
-        prefs.DeskopButton2.PerformClick()
+        prefs.DesktopButton2.PerformClick()
         Assert.Equal(Desktop, prefs.PathBoxB1.Text)
         prefs.DesktopButton1.PerformClick()
         Assert.Equal(Desktop, prefs.PathBox1.Text)
