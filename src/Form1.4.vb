@@ -108,24 +108,24 @@ Partial Public Class Form1
 
         ListViewP1.Items.Clear() 'clear listview
 
-        Dim xmlerror As New XmlDocument()   'detects and reports error 
-        xmlerror.XmlResolver = Nothing
-        xmlerror.Load(settingsxml1)
+        Dim xmlRead As New XmlDocument()
+        xmlRead.XmlResolver = Nothing
+        xmlRead.Load(settingsxml1)
 
         ' The root must be PictData with one MsgPictures element per record. With no records the
         ' list stays empty. A record missing any of the six children makes SelectSingleNode return
         ' Nothing, and InnerText then throws out of pLoad, since there is no Try here.
-        Dim nList As XmlNodeList = xmlerror.SelectNodes("PictData/MsgPictures") 'load data
+        Dim nList As XmlNodeList = xmlRead.SelectNodes("PictData/MsgPictures") 'load data
         Dim node As XmlNode
         For Each node In nList
-            Dim Ipt1 As String = node.SelectSingleNode("pTitle").InnerText
-            Dim Ipt2 As String = node.SelectSingleNode("pFile").InnerText
-            Dim Ipt3 As String = node.SelectSingleNode("pSecs").InnerText
-            Dim Ipt4 As String = node.SelectSingleNode("X1").InnerText
-            Dim Ipt5 As String = node.SelectSingleNode("X2").InnerText
-            Dim Ipt6 As String = node.SelectSingleNode("X3").InnerText
+            Dim pTitle As String = node.SelectSingleNode("pTitle").InnerText
+            Dim pFile As String = node.SelectSingleNode("pFile").InnerText
+            Dim pSecs As String = node.SelectSingleNode("pSecs").InnerText
+            Dim pX1 As String = node.SelectSingleNode("X1").InnerText
+            Dim pX2 As String = node.SelectSingleNode("X2").InnerText
+            Dim pX3 As String = node.SelectSingleNode("X3").InnerText
             ' Column order must match the SubItems indexes written by pSave.
-            ListViewP1.Items.Add(New ListViewItem(New String() {Ipt1, Ipt2, Ipt3, Ipt4, Ipt5, Ipt6})) 'listview add
+            ListViewP1.Items.Add(New ListViewItem(New String() {pTitle, pFile, pSecs, pX1, pX2, pX3})) 'listview add
         Next
 
     End Sub
@@ -203,27 +203,27 @@ Partial Public Class Form1
 
         ListViewM1.Items.Clear() 'clear listview
 
-        Dim xmlerror As New XmlDocument()   'detects and reports error 
-        xmlerror.XmlResolver = Nothing
-        xmlerror.Load(settingsxml2)
+        Dim xmlRead As New XmlDocument()
+        xmlRead.XmlResolver = Nothing
+        xmlRead.Load(settingsxml2)
 
         ' The root must be MsgData with one Messages element per record. All ten children must
         ' exist, or InnerText throws out of mLoad.
-        Dim nList As XmlNodeList = xmlerror.SelectNodes("MsgData/Messages") 'load data
+        Dim nList As XmlNodeList = xmlRead.SelectNodes("MsgData/Messages") 'load data
         Dim node As XmlNode
         For Each node In nList
-            Dim Imt1 As String = node.SelectSingleNode("mTitle").InnerText
-            Dim Imt2 As String = node.SelectSingleNode("mMessage").InnerText
-            Dim Imt3 As String = node.SelectSingleNode("mTSecs").InnerText
-            Dim Imt4 As String = node.SelectSingleNode("mDate").InnerText
-            Dim Imt5 As String = node.SelectSingleNode("pPath").InnerText
-            Dim Imt6 As String = node.SelectSingleNode("pTSecs").InnerText
-            Dim Imt7 As String = node.SelectSingleNode("mStars").InnerText
-            Dim Imt8 As String = node.SelectSingleNode("X1").InnerText
-            Dim Imt9 As String = node.SelectSingleNode("X2").InnerText
-            Dim Imt10 As String = node.SelectSingleNode("X3").InnerText
+            Dim mTitle As String = node.SelectSingleNode("mTitle").InnerText
+            Dim mMessage As String = node.SelectSingleNode("mMessage").InnerText
+            Dim mTSecs As String = node.SelectSingleNode("mTSecs").InnerText
+            Dim mDate As String = node.SelectSingleNode("mDate").InnerText
+            Dim pPath As String = node.SelectSingleNode("pPath").InnerText
+            Dim pTSecs As String = node.SelectSingleNode("pTSecs").InnerText
+            Dim mStars As String = node.SelectSingleNode("mStars").InnerText
+            Dim mX1 As String = node.SelectSingleNode("X1").InnerText
+            Dim mX2 As String = node.SelectSingleNode("X2").InnerText
+            Dim mX3 As String = node.SelectSingleNode("X3").InnerText
             ' Column order must match the SubItems indexes written by mSave.
-            ListViewM1.Items.Add(New ListViewItem(New String() {Imt1, Imt2, Imt3, Imt4, Imt5, Imt6, Imt7, Imt8, Imt9, Imt10})) 'listview add
+            ListViewM1.Items.Add(New ListViewItem(New String() {mTitle, mMessage, mTSecs, mDate, pPath, pTSecs, mStars, mX1, mX2, mX3})) 'listview add
         Next
 
     End Sub

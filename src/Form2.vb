@@ -190,16 +190,16 @@ Public Class Form2
 
     Private Sub AddButton1_Click(sender As Object, e As EventArgs) Handles AddButton1.Click
         Dim dtClicked As Date = DateTime.Now
-        Try : Dim sQuantum As String
+        Try : Dim sDate As String
             Dim itmA As ListViewItem
-            Dim itmDate As Date = New DateTime(1980, 1, 1, 0, 0, 0)                         'START DATE/TIME
+            Dim startDate As Date = New DateTime(1980, 1, 1, 0, 0, 0)                         'START DATE/TIME
 
             ' This is the whole number of seconds from 1 January 1980, local time, to now. One day
             ' after that start gives 86400. CLng rounds any fraction of a second.
-            Dim dtCurrent As Date = DateTime.Now : Dim tsSpan As TimeSpan = dtCurrent.Subtract(itmDate) : Dim lTime As Long = CLng(tsSpan.TotalSeconds)
+            Dim dtCurrent As Date = DateTime.Now : Dim tsSpan As TimeSpan = dtCurrent.Subtract(startDate) : Dim lTime As Long = CLng(tsSpan.TotalSeconds)
             ' Year, month, day, hour, minute and second are joined by commas with no zero padding,
             ' so 9 o'clock is written as 9, not 09.
-            sQuantum = "" & dtCurrent.Year & "," & dtCurrent.Month & "," & dtCurrent.Day & "," & dtCurrent.Hour & "," & dtCurrent.Minute & "," & dtCurrent.Second
+            sDate = "" & dtCurrent.Year & "," & dtCurrent.Month & "," & dtCurrent.Day & "," & dtCurrent.Hour & "," & dtCurrent.Minute & "," & dtCurrent.Second
             itmA = New ListViewItem
             itmA.Text = TitleBoxR1.Text
             ' Columns are added by position: title, RTF body, seconds, time stamp, two picture
@@ -207,7 +207,7 @@ Public Class Form2
             ' column after it.
             itmA.SubItems.Add(MsgBoxR1.Rtf)
             itmA.SubItems.Add(lTime)
-            itmA.SubItems.Add(sQuantum)
+            itmA.SubItems.Add(sDate)
             ' For built-in pictures, both picture fields hold the combo index. For a custom
             ' picture, they hold the hidden path and seconds values.
             If ComboBox2.SelectedIndex = 0 Then

@@ -288,21 +288,21 @@ Public Class Form3
 #Region "Okaying"
     Private Sub OkayTimer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
         'Check, if values in input field are valid and enable OkayButton1 if required
-        Dim tmpS1 As String = NameBoxR1.Text
-        Dim t0l As Integer
-        Dim tpl As Integer
-        Dim onl As Integer
+        Dim sTitle As String = NameBoxR1.Text
+        Dim titleOk As Integer
+        Dim pathOk As Integer
+        Dim charsOk As Integer
         ' Rules for the Add button: the title has at least three characters (Len of an empty box
         ' is 0), a file has been chosen, and the title has no double quote, ampersand or
         ' apostrophe. This check reruns every 250 ms.
-        If Len(tmpS1) >= 3 Then t0l = 1 Else t0l = 0
-        If PathBoxR1.Text = "" Then tpl = 0 Else tpl = 1
-        If tmpS1.Contains("""") Or tmpS1.Contains("&") Or tmpS1.Contains("'") Then
-            onl = 0 : Label3.Visible = True
+        If Len(sTitle) >= 3 Then titleOk = 1 Else titleOk = 0
+        If PathBoxR1.Text = "" Then pathOk = 0 Else pathOk = 1
+        If sTitle.Contains("""") Or sTitle.Contains("&") Or sTitle.Contains("'") Then
+            charsOk = 0 : Label3.Visible = True
         Else
-            onl = 1 : Label3.Visible = False
+            charsOk = 1 : Label3.Visible = False
         End If
-        If t0l = 1 And tpl = 1 And onl = 1 Then OkayButton1.Enabled = True Else OkayButton1.Enabled = False
+        If titleOk = 1 And pathOk = 1 And charsOk = 1 Then OkayButton1.Enabled = True Else OkayButton1.Enabled = False
     End Sub
 
 

@@ -25,16 +25,16 @@ Public Class Form4
     Private Sub OkayTimer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkayTimer1.Tick
         ' Form3's rule for a title: at least three characters and no double quote, ampersand or
         ' apostrophe.
-        Dim tmpS1 As String = NameBoxR1.Text
-        Dim t0l As Integer
-        Dim onl As Integer
-        If Len(tmpS1) >= 3 Then t0l = 1 Else t0l = 0
-        If tmpS1.Contains("""") Or tmpS1.Contains("&") Or tmpS1.Contains("'") Then
-            onl = 0 : Label3.Visible = True
+        Dim sTitle As String = NameBoxR1.Text
+        Dim titleOk As Integer
+        Dim charsOk As Integer
+        If Len(sTitle) >= 3 Then titleOk = 1 Else titleOk = 0
+        If sTitle.Contains("""") Or sTitle.Contains("&") Or sTitle.Contains("'") Then
+            charsOk = 0 : Label3.Visible = True
         Else
-            onl = 1 : Label3.Visible = False
+            charsOk = 1 : Label3.Visible = False
         End If
-        If t0l = 1 And onl = 1 Then OkayButton1.Enabled = True Else OkayButton1.Enabled = False
+        If titleOk = 1 And charsOk = 1 Then OkayButton1.Enabled = True Else OkayButton1.Enabled = False
     End Sub
 
     ''' <summary>

@@ -275,18 +275,18 @@ Public Class Form5
         ' The title needs at least 3 characters.
         If Len(sTitle) >= 3 Then vlength = 1 Else vlength = 0
 
-        Dim v3 As Int32
+        Dim vchars As Int32
 
         ' The title is rejected if it contains a double quote, an ampersand or an apostrophe.
         If sTitle.Contains("""") Or sTitle.Contains("&") Or sTitle.Contains("'") Then
-            v3 = 0
+            vchars = 0
             Label4.Visible = True
         Else
-            v3 = 1
+            vchars = 1
             Label4.Visible = False
         End If
 
-        If vlength = 1 And v3 = 1 Then UpdateButton1.Enabled = True Else UpdateButton1.Enabled = False
+        If vlength = 1 And vchars = 1 Then UpdateButton1.Enabled = True Else UpdateButton1.Enabled = False
     End Sub
 
 

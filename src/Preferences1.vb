@@ -648,7 +648,7 @@ Public Class Preferences1
     Private Sub PictureBoxB1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureBoxB1.DragDrop
         Dim table As Array = CType(e.Data.GetData(DataFormats.FileDrop), Array)
 
-        Dim FilePart As String
+        Dim myPicExt As String
         Dim FileDest As String
         Dim newImage As Image
         Dim X As Integer = 0
@@ -668,18 +668,18 @@ Public Class Preferences1
                 If fExt = ".bmp" Or fExt = ".jpg" Or fExt = ".jpeg" Or fExt = ".png" _
                     Or fExt = ".tif" Or fExt = ".tiff" Then
 
-                    FilePart = ".jpg"
-                    Dim mFP0 As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & Form1.CompanyFolder &
+                    myPicExt = ".jpg"
+                    Dim appFolder1 As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & Form1.CompanyFolder &
                     "\" & Form1.AppFolder & "\" & "Pictures"
-                    Dim mFP1 As String = System.IO.Path.GetFullPath(mFP0)
+                    Dim picFolder1 As String = System.IO.Path.GetFullPath(appFolder1)
 
                     Dim dt As Date = System.DateTime.Now
                     ' The drop index i comes first so that files in one drop get distinct names
                     ' even when TickCount has not advanced between them.
-                    Dim mFP2 As String = i & dt.Year & dt.Month & dt.Day _
+                    Dim myPicFName As String = i & dt.Year & dt.Month & dt.Day _
                         & Environment.TickCount
 
-                    FileDest = IO.Path.Combine(mFP1, mFP2 & FilePart)
+                    FileDest = IO.Path.Combine(picFolder1, myPicFName & myPicExt)
 
                     Try
                         'Create picture from Source and save to Destination
@@ -822,10 +822,10 @@ Public Class Preferences1
     Private Sub DeleteButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButton2.Click
         Dim xCreated As Boolean = False
 
-        Dim xMSecs As Integer = 0
+        Dim xIndex As Integer = 0
         ' This index is used directly on Form1.ListViewP1. That works because xLoad copies Form1's
         ' items in the same order.
-        xMSecs = ListViewP8.SelectedItems.Item(0).Index
+        xIndex = ListViewP8.SelectedItems.Item(0).Index
 
         Dim xOptions() As String = {ListViewP8.Items(ListViewP8.SelectedItems.Item(0).Index).SubItems(0).Text,
             ListViewP8.Items(ListViewP8.SelectedItems.Item(0).Index).SubItems(1).Text,
@@ -846,11 +846,11 @@ Public Class Preferences1
 
             ' Title and seconds stamp must both match at that index before anything is removed.
             ' Otherwise only a message is shown.
-            If Form1.ListViewP1.Items(xMSecs).SubItems(0).Text = xOptions(0) And Form1.ListViewP1.Items(xMSecs).SubItems(2).Text = xOptions(2) Then
+            If Form1.ListViewP1.Items(xIndex).SubItems(0).Text = xOptions(0) And Form1.ListViewP1.Items(xIndex).SubItems(2).Text = xOptions(2) Then
                 Try
                     ' The list entry is removed and saved before the file is deleted. If the
                     ' delete then throws, the entry is already gone and only the message appears.
-                    Form1.ListViewP1.Items.RemoveAt(xMSecs)
+                    Form1.ListViewP1.Items.RemoveAt(xIndex)
                     Form1.pSave()
                     Form1.pLoad()
                     ' Rebuilding the list clears the selection. SelectedIndexChanged then disables
