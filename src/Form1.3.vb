@@ -122,14 +122,14 @@ Partial Public Class Form1
         Dim winxml As New XmlDocument()
 
         Try
-            winxml.Load(CStr(settingsxml0))
+            winxml.Load(settingsxml0)
             ' If either node is missing, SelectSingleNode returns Nothing. The assignment then
             ' throws, the general handler swallows it, and nothing is saved.
             Dim node1 As XmlNode = winxml.SelectSingleNode("Data/WinWidth")
             Dim node2 As XmlNode = winxml.SelectSingleNode("Data/WinHeight")
             node1.InnerText = CStr(Me.Width)
             node2.InnerText = CStr(Me.Height)
-            winxml.Save(CStr(settingsxml0))
+            winxml.Save(settingsxml0)
 
         Catch ex As FileNotFoundException
 
@@ -154,12 +154,12 @@ Partial Public Class Form1
         Dim winxml As New XmlDocument()
 
         Try
-            winxml.Load(CStr(settingsxml0))
+            winxml.Load(settingsxml0)
             Dim node1 As XmlNode = winxml.SelectSingleNode("Data/WinLeft")
             Dim node2 As XmlNode = winxml.SelectSingleNode("Data/WinTop")
             node1.InnerText = CStr(Me.Left)
             node2.InnerText = CStr(Me.Top)
-            winxml.Save(CStr(settingsxml0))
+            winxml.Save(settingsxml0)
 
         Catch ex As FileNotFoundException
 
@@ -178,8 +178,7 @@ Partial Public Class Form1
 
         ' From 0, four ticks of 0.25 reach full opacity.
         Me.Opacity = Me.Opacity + 0.25
-        ' The 0 converts to False.
-        If Me.Opacity >= 1 Then TimerO.Enabled = 0
+        If Me.Opacity >= 1 Then TimerO.Enabled = False
 
     End Sub
 
@@ -269,7 +268,7 @@ Partial Public Class Form1
             Dim bwinxml As New XmlDocument()
             ' The document is loaded before Show, so a missing or unreadable settings file stops
             ' Preferences from opening.
-            bwinxml.Load(CStr(settingsxml0))
+            bwinxml.Load(settingsxml0)
             Preferences1.Show()
 
             ' With no saved position, the window is aligned to this form's top and centred across
@@ -291,7 +290,7 @@ Partial Public Class Form1
             End If
             ' This disables the main form while Preferences is open. Nothing in this method
             ' enables it again.
-            Me.Enabled = 0
+            Me.Enabled = False
 
         Catch ex As FileNotFoundException
 

@@ -155,7 +155,7 @@ Public Class Form2
                 dpBmp = New System.Drawing.Bitmap(pathBmp)
                 pathBmp.Dispose()
                 If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
-                PictureBox2.Image = CType(dpBmp, Image)
+                PictureBox2.Image = dpBmp
                 pPathBox1.Text = Form1.ListViewP1.Items(num).SubItems(1).Text
                 pTSecsBox1.Text = Form1.ListViewP1.Items(num).SubItems(2).Text
             Catch ex As Exception
@@ -189,7 +189,6 @@ Public Class Form2
     End Sub
 
     Private Sub AddButton1_Click(sender As Object, e As EventArgs) Handles AddButton1.Click
-        Dim dtClicked As Date = DateTime.Now
         Try : Dim sDate As String
             Dim itmA As ListViewItem
             Dim startDate As Date = New DateTime(1980, 1, 1, 0, 0, 0)                         'START DATE/TIME

@@ -15,7 +15,6 @@ Public Class Form3
         rct.Width = Source.Width + (Border * 2)
         rct.Height = Source.Height + (Border * 2)
         Dim Result As New Bitmap(rct.Width, rct.Height)
-        Dim Result2 As New Bitmap(Source.Width + (Border * 2), Source.Height + (Border * 2))
         ' define the size and location of the input within the result
         Dim rctSource As New Rectangle(Border, Border, Source.Width, Source.Height)
         ' fill the result with the Frame color
@@ -28,7 +27,6 @@ Public Class Form3
         ' paint Source onto Result
         g.DrawImage(Source, rctSource)
         g.Dispose()
-        Result2.Dispose()
         Return Result
     End Function
 
@@ -76,8 +74,7 @@ Public Class Form3
 
     Private Sub Form3_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         QuitToolStripMenuItem.Enabled = False
-        Dim tL As String = "Adding message pictures..."
-        If tL = "" Then Text = Form1.AppTitle Else Text = tL
+        Text = "Adding message pictures..."
         TopMost = True
         ' "1" marks this dialog as open. FormClosed sets it back to "0".
         Form1.Form3Box1.Text = "1"

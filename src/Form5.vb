@@ -64,7 +64,7 @@ Public Class Form5
         ' The fade steps opacity through 1.0, 0.9 … 0.1, sleeping 5 ms each time. That blocks the
         ' UI thread for about 50 ms.
         While ovalue >= 10
-            Me.Opacity = 1 * (ovalue / 100)
+            Me.Opacity = ovalue / 100
             Me.Refresh()
             System.Threading.Thread.Sleep(5)
             ovalue = ovalue - 10
@@ -241,11 +241,11 @@ Public Class Form5
                 Pic = New Bitmap(Form1.ListViewP1.Items(selectedindex).SubItems(1).Text)
                 ' Drawing into a second Bitmap lets the file-backed one be disposed, which
                 ' releases the lock GDI+ holds on the image file.
-                Pic2 = New Bitmap(CType(Pic, Image))
+                Pic2 = New Bitmap(Pic)
 
                 Pic.Dispose()
                 If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
-                PictureBox2.Image = CType(Pic2, Image)
+                PictureBox2.Image = Pic2
 
                 pPathBox1.Text = Form1.ListViewP1.Items(selectedindex).SubItems(1).Text
                 pTSecsBox1.Text = Form1.ListViewP1.Items(selectedindex).SubItems(2).Text
@@ -297,8 +297,6 @@ Public Class Form5
     ''' update.
     ''' </summary>
     Private Sub Update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton1.Click
-        Dim DateAdded As DateTime
-        DateAdded = DateTime.Now
 
         Try
 

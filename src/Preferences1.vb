@@ -246,7 +246,7 @@ Public Class Preferences1
             Me.Opacity = (X / 100)
             Me.Refresh()
             System.Threading.Thread.Sleep(5)
-            X = X + -10
+            X = X - 10
         Loop Until X < 10
     End Sub
 
@@ -549,7 +549,6 @@ Public Class Preferences1
         RectBounds.Height = Source.Height + (Border * 2)
 
         Dim FinalBmp As New Bitmap(RectBounds.Width, RectBounds.Height)
-        Dim MakeRectImage As New Bitmap(Source.Width + (Border * 2), Source.Height + (Border * 2))
 
         ' Define a new bounds for existing image, leaving borders
         Dim ImageBounds As New Rectangle(Border, Border, Source.Width, Source.Height)
@@ -566,7 +565,6 @@ Public Class Preferences1
         ' Draw the source picture on the final bitmap.
         GfxFinal.DrawImage(Source, ImageBounds)
         GfxFinal.Dispose()
-        MakeRectImage.Dispose()
 
         Return FinalBmp
     End Function
@@ -651,7 +649,6 @@ Public Class Preferences1
         Dim myPicExt As String
         Dim FileDest As String
         Dim newImage As Image
-        Dim X As Integer = 0
 
         For i = 0 To table.Length - 1
             Dim fi = New System.IO.FileInfo(table(i))
@@ -717,7 +714,6 @@ Public Class Preferences1
 
                         Form1.ListViewP1.Items.Add(pItm)
 
-                        X = X + 1
 
                     Catch ex As Exception
                         MsgBox(Form1.AppTitle & " cannot load " & fi.Name & ".")
