@@ -816,7 +816,7 @@ Public Class Preferences1
     End Sub
 
     Private Sub DeleteButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButton2.Click
-        Dim xCreated As Boolean = False
+        Dim xConfirmed As Boolean = False
 
         Dim xIndex As Integer = 0
         ' This index is used directly on Form1.ListViewP1. That works because xLoad copies Form1's
@@ -836,9 +836,9 @@ Public Class Preferences1
             End If
         End If
 
-        xCreated = True
+        xConfirmed = True
 
-        If xCreated = True Then
+        If xConfirmed = True Then
 
             ' Title and seconds stamp must both match at that index before anything is removed.
             ' Otherwise only a message is shown.
